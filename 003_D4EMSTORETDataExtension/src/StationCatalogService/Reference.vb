@@ -373,4 +373,14 @@ Namespace StationCatalogService
         End Property
     End Class
     
+    Public Delegate Sub getWatershedStationCharTypeSummaryCompletedEventHandler(ByVal sender As Object, ByVal e As getWatershedStationCharTypeSummaryCompletedEventArgs)
+    
+    Public Delegate Sub getWatershedOrgStationCharTypeSummaryCompletedEventHandler(ByVal sender As Object, ByVal e As getWatershedOrgStationCharTypeSummaryCompletedEventArgs)
+    
+    Public Delegate Sub getStationCharacteristicSummaryCompletedEventHandler(ByVal sender As Object, ByVal e As getStationCharacteristicSummaryCompletedEventArgs)
+    
+    Public Delegate Sub getStationCharTypeSummaryUsingXMLInputCompletedEventHandler(ByVal sender As Object, ByVal e As getStationCharTypeSummaryUsingXMLInputCompletedEventArgs)
+    
+    Public Delegate Sub getStationCharTypeSummaryUsingStringInputCompletedEventHandler(ByVal sender As Object, ByVal e As getStationCharTypeSummaryUsingStringInputCompletedEventArgs)
+    
 End Namespace

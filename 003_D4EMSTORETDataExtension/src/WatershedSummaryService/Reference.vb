@@ -424,4 +424,37 @@ Namespace WatershedSummaryService
         End Property
     End Class
     
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class getOrganizationCharTypeCharacteristicSummaryCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As String
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),String)
+            End Get
+        End Property
+    End Class
+    
+    Public Delegate Sub getOrganizationSummaryCompletedEventHandler(ByVal sender As Object, ByVal e As getOrganizationSummaryCompletedEventArgs)
+    
+    Public Delegate Sub getOrganizationCharTypeSummaryCompletedEventHandler(ByVal sender As Object, ByVal e As getOrganizationCharTypeSummaryCompletedEventArgs)
+    
+    Public Delegate Sub getOrganizationCharTypeCharacteristicSummaryCompletedEventHandler(ByVal sender As Object, ByVal e As getOrganizationCharTypeCharacteristicSummaryCompletedEventArgs)
+    
+    Public Delegate Sub getCharacteristicSummaryCompletedEventHandler(ByVal sender As Object, ByVal e As getCharacteristicSummaryCompletedEventArgs)
+    
+    Public Delegate Sub getCharTypeSummaryCompletedEventHandler(ByVal sender As Object, ByVal e As getCharTypeSummaryCompletedEventArgs)
+    
+    Public Delegate Sub getCharTypeCharacteristicSummaryCompletedEventHandler(ByVal sender As Object, ByVal e As getCharTypeCharacteristicSummaryCompletedEventArgs)
+    
 End Namespace
