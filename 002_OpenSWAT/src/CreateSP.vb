@@ -25,9 +25,10 @@ Module CreateSP
             " SET ProductName = inProductName WHERE ProductID = inProductID;"
             CreateStoredProc(strSQL, dbPath)
         Catch ex As System.SystemException
-            ' Errors are only shown to the user, never rethrown, so the caller can't tell whether
-            ' all four procedures exist.
+            ' Errors are shown to the user and rethrown, so the caller knows not all four procedures
+            ' exist.
             MsgBox(ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -52,13 +53,16 @@ Module CreateSP
             cnn.Close()
         End If
         ' Each statement opens its own connection and runs on its own, with no shared transaction.
-        cnn.Open()
+        Try
+            cnn.Open()
 
-        'Execute the OleDbCommand to create the StoredProc.
-        cmd.ExecuteNonQuery()
-
-        ' Close the connection.
-        cnn.Close()
+            'Execute the OleDbCommand to create the StoredProc.
+            cmd.ExecuteNonQuery()
+        Finally
+            ' Close the connection and release the command, also when the statement fails.
+            cnn.Close()
+            cmd.Dispose()
+        End Try
 
     End Sub
 
@@ -86,6 +90,7 @@ Module CreateSP
             CreateStoredProc(strSQL, dbPath)
         Catch ex As System.SystemException
             MsgBox(ex.Message)
+            Throw
         End Try
     End Sub
 

@@ -290,6 +290,7 @@ Public Class frmHRUs
             Me.Hide()
 
         Catch ex As Exception
+            Me.Cursor = System.Windows.Forms.Cursors.Default
             MapWinUtility.Logger.Msg(ex.Message, MsgBoxStyle.OkOnly, "Define HRUs Problem")
 
         End Try
@@ -336,10 +337,9 @@ Public Class frmHRUs
     Private Function getQGetSoilClassAreaBySubbasinID_LU(ByVal sID As Integer, ByVal lCode As String) As String
         Dim qGetSoilClassAreaBySubbasinID_LU As String
 
-        ' LIKE with a trailing % matches codes as prefixes, so a code that is a prefix of another
-        ' code also picks up that code's rows. Doubling single quotes keeps a quote in a code from
-        ' ending the SQL literal.
-        qGetSoilClassAreaBySubbasinID_LU = "SELECT [slope].[SOIL_CODE] ,SUM ( [slope].[AREA]) AS [Soil_Area] FROM([slope]) WHERE (([slope].[SUBBASIN] = " & sID & ") And ([slope].[LU_CODE] LIKE '" & Replace(lCode, "'", "''") & "%')) GROUP BY [slope].[SOIL_CODE];"
+        ' Codes are compared whole, so a code that is a prefix of another keeps only its own rows.
+        ' Doubling single quotes keeps a quote in a code from ending the SQL literal.
+        qGetSoilClassAreaBySubbasinID_LU = "SELECT [slope].[SOIL_CODE] ,SUM ( [slope].[AREA]) AS [Soil_Area] FROM([slope]) WHERE (([slope].[SUBBASIN] = " & sID & ") And ([slope].[LU_CODE] = '" & Replace(lCode, "'", "''") & "')) GROUP BY [slope].[SOIL_CODE];"
 
         Return qGetSoilClassAreaBySubbasinID_LU
 
@@ -347,7 +347,7 @@ Public Class frmHRUs
     Private Function getQGetSlopeAreaBySubbasinID_LU_Soil(ByVal sID As Integer, ByVal lCode As String, ByVal sCode As String) As String
         Dim qGetSlopeAreaBySubbasinID_LU_Soil As String
 
-        qGetSlopeAreaBySubbasinID_LU_Soil = "SELECT slope.SLOPE_CODE , SUM ( slope.AREA) AS Slope_Area FROM(slope) WHERE(slope.SUBBASIN = " & sID & " And slope.LU_CODE LIKE '" & Replace(lCode, "'", "''") & "%' And slope.SOIL_CODE LIKE '" & Replace(sCode, "'", "''") & "%'  ) GROUP BY slope.SLOPE_CODE;"
+        qGetSlopeAreaBySubbasinID_LU_Soil = "SELECT slope.SLOPE_CODE , SUM ( slope.AREA) AS Slope_Area FROM(slope) WHERE(slope.SUBBASIN = " & sID & " And slope.LU_CODE = '" & Replace(lCode, "'", "''") & "' And slope.SOIL_CODE = '" & Replace(sCode, "'", "''") & "'  ) GROUP BY slope.SLOPE_CODE;"
 
         Return qGetSlopeAreaBySubbasinID_LU_Soil
 
@@ -355,7 +355,7 @@ Public Class frmHRUs
     Private Function getMeanSlope(ByVal slopeCode As String, ByVal sID As Integer, ByVal lCode As String, ByVal sCode As String) As String
         Dim qMeanSlope As String
 
-        qMeanSlope = "SELECT slope.MEAN_SLOPE FROM(slope) WHERE slope.SLOPE_CODE LIKE '" & Replace(slopeCode, "'", "''") & "%' AND slope.SUBBASIN = " & sID & " And slope.LU_CODE LIKE '" & Replace(lCode, "'", "''") & "%' And slope.SOIL_CODE LIKE '" & Replace(sCode, "'", "''") & "%'"
+        qMeanSlope = "SELECT slope.MEAN_SLOPE FROM(slope) WHERE slope.SLOPE_CODE = '" & Replace(slopeCode, "'", "''") & "' AND slope.SUBBASIN = " & sID & " And slope.LU_CODE = '" & Replace(lCode, "'", "''") & "' And slope.SOIL_CODE = '" & Replace(sCode, "'", "''") & "'"
 
         Return qMeanSlope
     End Function
@@ -372,13 +372,13 @@ Public Class frmHRUs
 
     Private Function getDistSoilAReaBySubbasinIDAndLUCode(ByVal sID As Integer, ByVal lCode As String)
         Dim qDistSoilAreaBySBLU As String
-        qDistSoilAreaBySBLU = "SELECT DISTINCT hrus.SOIL, hrus.ARSO FROM(hrus) WHERE hrus.SUBBASIN= " & sID & " And hrus.LANDUSE LIKE '" & Replace(lCode, "'", "''") & "%';"
+        qDistSoilAreaBySBLU = "SELECT DISTINCT hrus.SOIL, hrus.ARSO FROM(hrus) WHERE hrus.SUBBASIN= " & sID & " And hrus.LANDUSE = '" & Replace(lCode, "'", "''") & "';"
         Return qDistSoilAreaBySBLU
     End Function
 
     Private Function getDistSlopeAreaBySubbasin_LUCode_SoilCode(ByVal sID As Integer, ByVal lCode As String, ByVal sCode As String) As String
         Dim qDistSoilAreaBySBLU As String
-        qDistSoilAreaBySBLU = "SELECT DISTINCT hrus.SLP, hrus.ARSLP, hrus.UNIQUECOMB, hrus.SLOPE, hrus.HRU_ID FROM(hrus)WHERE hrus.SUBBASIN = " & sID & " AND hrus.LANDUSE LIKE '" & Replace(lCode, "'", "''") & "%' AND hrus.SOIL LIKE '" & Replace(sCode, "'", "''") & "%';"
+        qDistSoilAreaBySBLU = "SELECT DISTINCT hrus.SLP, hrus.ARSLP, hrus.UNIQUECOMB, hrus.SLOPE, hrus.HRU_ID FROM(hrus)WHERE hrus.SUBBASIN = " & sID & " AND hrus.LANDUSE = '" & Replace(lCode, "'", "''") & "' AND hrus.SOIL = '" & Replace(sCode, "'", "''") & "';"
 
         Return qDistSoilAreaBySBLU
     End Function

@@ -64,6 +64,16 @@ Public Class frmHRUsTests
     End Sub
 
     <Fact>
+    Public Sub CreateHRUsKeepsCodesThatArePrefixesOfOthersApart()
+        DBLayer.FetchData(g_OSCfg.prjConnectionString(), "INSERT INTO slope VALUES (3, 'AGRL', 'S10', '0-5', 20, 4.0), (3, 'AGRL', 'S1', '0-5', 60, 2.0), (3, 'AG', 'S1', '0-5', 20, 1.0)")
+        dialog.cmdCreateHRUs.PerformClick()
+
+        Dim rows As String() = {"3_AG_S1_0-5 1 20 20", "3_AGRL_S1_0-5 2 60 60", "3_AGRL_S10_0-5 4 20 20"}
+        Assert.Equal(rows, Query("SELECT UNIQUECOMB, SLOPE, ARSO, ARSLP FROM hrus WHERE SUBBASIN = 3 ORDER BY HRU_ID").Cast(Of DataRow)().Select(Function(r) String.Join(" ", r.ItemArray)))
+        Assert.Equal(rows, Query("SELECT UNIQUECOMB, SLOPE, ARSO, ARSLP FROM dahrus WHERE SUBBASIN = 3 ORDER BY HRU_ID").Cast(Of DataRow)().Select(Function(r) String.Join(" ", r.ItemArray)))
+    End Sub
+
+    <Fact>
     Public Sub BlankThresholdShowsTheProblemAndLeavesHRUsUndefined()
         dialog.txtSoilValue.Text = " "
         dialog.cmdCreateHRUs.PerformClick()
