@@ -36,11 +36,11 @@ Public Class TriangularDistribution
 
         Dim lowWidth As Single = aT2 - aT1
         ' Peak height of the triangle; requires aT3 > aT1.
-        Dim fxx As Single = CSng(2.0# / (aT3 - aT1))
+        Dim peakHeight As Single = CSng(2.0# / (aT3 - aT1))
         Dim highWidth As Single = aT3 - aT2
 
-        Dim scaled As Single = u / fxx
-        Dim peakProb As Single = CSng(fxx * lowWidth * 0.5)
+        Dim scaled As Single = u / peakHeight
+        Dim peakProb As Single = CSng(peakHeight * lowWidth * 0.5)
         Dim disc, root As Single
         ' peakProb is the cumulative probability at the peak, so each branch inverts one side of
         ' the triangle.
@@ -55,9 +55,8 @@ Public Class TriangularDistribution
         End If
 
         'Normalize Factor
-        scaled = CSng((aT3 + aT2 + aT1) / 3.0)
         ' Maps the mean onto aT2. For 0, 0.5, 1 the mean is 0.5, so the factor is 1.
-        Generate = Generate * aT2 / scaled
+        Generate = Generate * aT2 / CSng((aT3 + aT2 + aT1) / 3.0)
         If Generate >= 1.0 Then
             Generate = 0.99
         ElseIf Generate <= 0.0 Then
