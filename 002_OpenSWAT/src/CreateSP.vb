@@ -2,28 +2,28 @@ Option Explicit On
 Imports ADODB
 
 Module CreateSP
-    Public Sub CreateStoredProcedures(ByVal tableName As String, ByVal dbPath As String)
+    Public Sub CreateStoredProcedures(ByVal tableName As String, ByVal cnString As String)
         Dim strSQL As String
         Try
             ' Statements run in order. The first failure skips the rest, and procedures already
             ' created stay in the database.
             strSQL = "CREATE PROC " & QuoteName("proc" & tableName & "List") & " AS SELECT * FROM " & QuoteName(tableName) & ";"
-            CreateStoredProc(strSQL, dbPath)
+            CreateStoredProc(strSQL, cnString)
             ' The table must have ProductID, ProductName and Price columns for these procedures to
             ' run.
             strSQL = "CREATE PROC " & QuoteName("proc" & tableName & "DeleteItem") & _
             "(inProductID NUMBER) AS DELETE FROM " & _
             QuoteName(tableName) & " WHERE ProductID = inProductID;"
-            CreateStoredProc(strSQL, dbPath)
+            CreateStoredProc(strSQL, cnString)
             strSQL = "CREATE PROC " & QuoteName("proc" & tableName & "AddItem") & _
             "(inProductID NUMBER, inProductName CHAR(20), inPrice DOUBLE) AS " & _
             "INSERT INTO " & QuoteName(tableName) & " (ProductID, ProductName, Price) Values " & _
             "(inProductID, inProductName,inPrice);"
-            CreateStoredProc(strSQL, dbPath)
+            CreateStoredProc(strSQL, cnString)
             strSQL = "CREATE PROC " & QuoteName("proc" & tableName & "UpdateItem") & "(inProductID NUMBER, " & _
             "inProductName CHAR (20)) AS UPDATE " & QuoteName(tableName) & _
             " SET ProductName = inProductName WHERE ProductID = inProductID;"
-            CreateStoredProc(strSQL, dbPath)
+            CreateStoredProc(strSQL, cnString)
         Catch ex As System.SystemException
             ' Errors are shown to the user and rethrown, so the caller knows not all four procedures
             ' exist.
@@ -39,9 +39,7 @@ Module CreateSP
         Dim cmd As New OleDb.OleDbCommand()
 
         ' Instantiate a new OleDbConnection.
-        Dim cnString1 As String = cnString
-        ' The string passed in is used as the whole OleDb connection string, not just a file path.
-        Dim cnn As OleDb.OleDbConnection = New OleDb.OleDbConnection(cnString1)
+        Dim cnn As OleDb.OleDbConnection = New OleDb.OleDbConnection(cnString)
 
         ' Set the OleDbCommand to use the OleDbConnection and
         ' the SQL statement passed into the method.
@@ -66,28 +64,28 @@ Module CreateSP
 
     End Sub
 
-    Public Sub CreateLUStoredProcedures(ByVal tableName As String, ByVal dbPath As String)
+    Public Sub CreateLUStoredProcedures(ByVal tableName As String, ByVal cnString As String)
         Dim strSQL As String
         Try
             'Basic LIST Item
             strSQL = "CREATE PROC " & QuoteName("proc" & tableName & "List") & " AS SELECT * FROM " & QuoteName(tableName) & ";"
-            CreateStoredProc(strSQL, dbPath)
+            CreateStoredProc(strSQL, cnString)
             'Basic DELETE Item
             strSQL = "CREATE PROC " & QuoteName("proc" & tableName & "DeleteItem") & _
             "(inLUID NUMBER) AS DELETE FROM " & _
             QuoteName(tableName) & " WHERE LUID = inLUID;"
-            CreateStoredProc(strSQL, dbPath)
+            CreateStoredProc(strSQL, cnString)
             'Basic ADD Item
             strSQL = "CREATE PROC " & QuoteName("proc" & tableName & "AddItem") & _
             "(inLUID NUMBER, strValue CHAR(20), strName CHAR(20)) AS " & _
             "INSERT INTO " & QuoteName(tableName) & " (LUID, LUValue, LUName) Values " & _
             "(inLUID, strValue,strName);"
-            CreateStoredProc(strSQL, dbPath)
+            CreateStoredProc(strSQL, cnString)
             'Basic UPDATE Item
             strSQL = "CREATE PROC " & QuoteName("proc" & tableName & "UpdateItem") & "(inLUID NUMBER, " & _
             "strName CHAR(20)) AS UPDATE " & QuoteName(tableName) & _
             " SET LUName = strName WHERE LUID = inLUID;"
-            CreateStoredProc(strSQL, dbPath)
+            CreateStoredProc(strSQL, cnString)
         Catch ex As System.SystemException
             MsgBox(ex.Message)
             Throw

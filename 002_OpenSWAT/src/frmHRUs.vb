@@ -60,8 +60,8 @@ Public Class frmHRUs
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         'HRUs Table
-        Dim exsitHru As Boolean = DBLayer.IsTableExist("hrus", g_OSCfg.prjConnectionString())
-        If exsitHru = True Then
+        Dim existHru As Boolean = DBLayer.IsTableExist("hrus", g_OSCfg.prjConnectionString())
+        If existHru = True Then
             DBLayer.dropTable("hrus", g_OSCfg.prjConnectionString())
         End If
         DBLayer.createHRUsTable(g_OSCfg.prjConnectionString())
@@ -92,7 +92,7 @@ Public Class frmHRUs
                 aSet_Q_LU = DBLayer.FetchData(g_OSCfg.prjConnectionString(), getQGetLUAreaBySubbasinID(SubBID))
                 nRows_Q_LU = aSet_Q_LU.Tables(0).Rows.Count
                 For xRow_Q_LU = 0 To nRows_Q_LU - 1
-                    Dim land_Use_area, macc As Double
+                    Dim land_Use_area As Double
                     ' Reset to zero for each land use, so when the threshold fails the soil loop
                     ' below runs no times and the land use is dropped.
                     Dim nRows_ssArea As Integer = 0
@@ -137,8 +137,7 @@ Public Class frmHRUs
                         For xRow_sl = 0 To nRows_sl - 1
                             Dim slope_Area As Double
                             Dim uniqueID, HRUid As String
-                            Dim slope_area_double, mean_slope As Double
-                            Dim HRU_ID As Integer
+                            Dim mean_slope As Double
                             slope_Area = Util.findAvgArea(aSet_ssArea.Tables(0).Rows(xRow_ssArea).Item("Soil_Area"), aSet_sl.Tables(0).Rows(xRow_sl).Item("Slope_Area"))
                             If optPerc.Checked Then
                                 If slope_Area >= Double.Parse(Trim(txtSlpValue.Text)) Then
@@ -178,8 +177,7 @@ Public Class frmHRUs
                 Next
             Next
             'Calculate distributed HRUs
-            Dim sb_nrows, sb_xrows As Integer
-            Dim sb_aSet As DataSet
+            Dim sb_xrows As Integer
             Dim sbArea As Double
             ' The second pass reads back the hrus rows written above, so it must run after the
             ' first pass finishes. It reuses nRows and aSet so that both passes cover the same
@@ -189,7 +187,6 @@ Public Class frmHRUs
                 Dim lu_nrows As Integer = 0
                 Dim lu_xrows As Integer
                 Dim sb_aSet_Q_LU As DataSet
-                Dim sb_Q_LU_qString As String
                 sb_aSet_Q_LU = New DataSet
                 land_Area = 0
                 sbArea = 0
@@ -221,7 +218,7 @@ Public Class frmHRUs
                     ' 60 for the first land use.
                     Frac_LU_SB_Area = luArea / land_Area
                     DistHruArea = sbArea * Frac_LU_SB_Area
-                    sb_Soil = DBLayer.FetchData(g_OSCfg.prjConnectionString(), getDistSoilAReaBySubbasinIDAndLUCode(SubBID, LUCode))
+                    sb_Soil = DBLayer.FetchData(g_OSCfg.prjConnectionString(), getDistSoilAreaBySubbasinIDAndLUCode(SubBID, LUCode))
                     sb_nSoilRows = sb_Soil.Tables(0).Rows.Count
                     'Start soil loop
                     For soilSumArea = 0 To sb_nSoilRows - 1
@@ -327,60 +324,34 @@ Public Class frmHRUs
         End Set
     End Property
 
-    Private Function getQGetLUAreaBySubbasinID(ByVal suubasinID As Integer) As String
-        Dim qGetLUAreaBySubbasinID As String
-        qGetLUAreaBySubbasinID = "SELECT slope.LU_CODE , SUM ( slope.AREA) AS Subbasin_Area FROM(slope) WHERE(slope.SUBBASIN = " & suubasinID & ") GROUP BY slope.LU_CODE;"
-        Return qGetLUAreaBySubbasinID
-
+    Private Function getQGetLUAreaBySubbasinID(ByVal sID As Integer) As String
+        Return "SELECT slope.LU_CODE , SUM ( slope.AREA) AS Subbasin_Area FROM(slope) WHERE(slope.SUBBASIN = " & sID & ") GROUP BY slope.LU_CODE;"
     End Function
 
     Private Function getQGetSoilClassAreaBySubbasinID_LU(ByVal sID As Integer, ByVal lCode As String) As String
-        Dim qGetSoilClassAreaBySubbasinID_LU As String
-
         ' Codes are compared whole, so a code that is a prefix of another keeps only its own rows.
         ' Doubling single quotes keeps a quote in a code from ending the SQL literal.
-        qGetSoilClassAreaBySubbasinID_LU = "SELECT [slope].[SOIL_CODE] ,SUM ( [slope].[AREA]) AS [Soil_Area] FROM([slope]) WHERE (([slope].[SUBBASIN] = " & sID & ") And ([slope].[LU_CODE] = '" & Replace(lCode, "'", "''") & "')) GROUP BY [slope].[SOIL_CODE];"
-
-        Return qGetSoilClassAreaBySubbasinID_LU
-
+        Return "SELECT [slope].[SOIL_CODE] ,SUM ( [slope].[AREA]) AS [Soil_Area] FROM([slope]) WHERE (([slope].[SUBBASIN] = " & sID & ") And ([slope].[LU_CODE] = '" & Replace(lCode, "'", "''") & "')) GROUP BY [slope].[SOIL_CODE];"
     End Function
     Private Function getQGetSlopeAreaBySubbasinID_LU_Soil(ByVal sID As Integer, ByVal lCode As String, ByVal sCode As String) As String
-        Dim qGetSlopeAreaBySubbasinID_LU_Soil As String
-
-        qGetSlopeAreaBySubbasinID_LU_Soil = "SELECT slope.SLOPE_CODE , SUM ( slope.AREA) AS Slope_Area FROM(slope) WHERE(slope.SUBBASIN = " & sID & " And slope.LU_CODE = '" & Replace(lCode, "'", "''") & "' And slope.SOIL_CODE = '" & Replace(sCode, "'", "''") & "'  ) GROUP BY slope.SLOPE_CODE;"
-
-        Return qGetSlopeAreaBySubbasinID_LU_Soil
-
+        Return "SELECT slope.SLOPE_CODE , SUM ( slope.AREA) AS Slope_Area FROM(slope) WHERE(slope.SUBBASIN = " & sID & " And slope.LU_CODE = '" & Replace(lCode, "'", "''") & "' And slope.SOIL_CODE = '" & Replace(sCode, "'", "''") & "'  ) GROUP BY slope.SLOPE_CODE;"
     End Function
     Private Function getMeanSlope(ByVal slopeCode As String, ByVal sID As Integer, ByVal lCode As String, ByVal sCode As String) As String
-        Dim qMeanSlope As String
-
-        qMeanSlope = "SELECT slope.MEAN_SLOPE FROM(slope) WHERE slope.SLOPE_CODE = '" & Replace(slopeCode, "'", "''") & "' AND slope.SUBBASIN = " & sID & " And slope.LU_CODE = '" & Replace(lCode, "'", "''") & "' And slope.SOIL_CODE = '" & Replace(sCode, "'", "''") & "'"
-
-        Return qMeanSlope
+        Return "SELECT slope.MEAN_SLOPE FROM(slope) WHERE slope.SLOPE_CODE = '" & Replace(slopeCode, "'", "''") & "' AND slope.SUBBASIN = " & sID & " And slope.LU_CODE = '" & Replace(lCode, "'", "''") & "' And slope.SOIL_CODE = '" & Replace(sCode, "'", "''") & "'"
     End Function
 
     Private Function getDistLUAreaBySubbasinID(ByVal sID As Integer) As String
-        Dim qDistLUAreaBySubbasinID As String
-
         ' DISTINCT is needed because ARLU is repeated on every HRU row of a land use. It collapses
         ' those rows to one row per land use and area pair.
-        qDistLUAreaBySubbasinID = "SELECT DISTINCT hrus.LANDUSE, hrus.ARLU FROM(hrus) WHERE hrus.SUBBASIN = " & sID & ";"
-
-        Return qDistLUAreaBySubbasinID
+        Return "SELECT DISTINCT hrus.LANDUSE, hrus.ARLU FROM(hrus) WHERE hrus.SUBBASIN = " & sID & ";"
     End Function
 
-    Private Function getDistSoilAReaBySubbasinIDAndLUCode(ByVal sID As Integer, ByVal lCode As String)
-        Dim qDistSoilAreaBySBLU As String
-        qDistSoilAreaBySBLU = "SELECT DISTINCT hrus.SOIL, hrus.ARSO FROM(hrus) WHERE hrus.SUBBASIN= " & sID & " And hrus.LANDUSE = '" & Replace(lCode, "'", "''") & "';"
-        Return qDistSoilAreaBySBLU
+    Private Function getDistSoilAreaBySubbasinIDAndLUCode(ByVal sID As Integer, ByVal lCode As String) As String
+        Return "SELECT DISTINCT hrus.SOIL, hrus.ARSO FROM(hrus) WHERE hrus.SUBBASIN= " & sID & " And hrus.LANDUSE = '" & Replace(lCode, "'", "''") & "';"
     End Function
 
     Private Function getDistSlopeAreaBySubbasin_LUCode_SoilCode(ByVal sID As Integer, ByVal lCode As String, ByVal sCode As String) As String
-        Dim qDistSoilAreaBySBLU As String
-        qDistSoilAreaBySBLU = "SELECT DISTINCT hrus.SLP, hrus.ARSLP, hrus.UNIQUECOMB, hrus.SLOPE, hrus.HRU_ID FROM(hrus)WHERE hrus.SUBBASIN = " & sID & " AND hrus.LANDUSE = '" & Replace(lCode, "'", "''") & "' AND hrus.SOIL = '" & Replace(sCode, "'", "''") & "';"
-
-        Return qDistSoilAreaBySBLU
+        Return "SELECT DISTINCT hrus.SLP, hrus.ARSLP, hrus.UNIQUECOMB, hrus.SLOPE, hrus.HRU_ID FROM(hrus)WHERE hrus.SUBBASIN = " & sID & " AND hrus.LANDUSE = '" & Replace(lCode, "'", "''") & "' AND hrus.SOIL = '" & Replace(sCode, "'", "''") & "';"
     End Function
 
     ''' <summary>
